@@ -26,7 +26,7 @@ Public Class Form1
 
         For Each fn As String In allfiles
 
-            Dim lastSlash As Integer = fn.LastIndexOf("\")
+            Dim lastSlash As Integer = fn.LastIndexOf(IO.Path.DirectorySeparatorChar)
 
             Dim filePath As String = fn.Substring(0, lastSlash + 1)
             Dim filename As String = fn.Substring(lastSlash + 1)
