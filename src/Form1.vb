@@ -33,12 +33,12 @@ Public Class Form1
 
             ' Each removal works on the result of the previous one, so an earlier removal can join
             ' text into a match for a later fragment.
-            filename = mysubString(filename, str1)
-            filename = mysubString(filename, str2)
-            filename = mysubString(filename, str3)
-            filename = mysubString(filename, str4)
-            filename = mysubString(filename, str5)
-            filename = mysubString(filename, str6)
+            filename = RemoveFirstMatch(filename, str1)
+            filename = RemoveFirstMatch(filename, str2)
+            filename = RemoveFirstMatch(filename, str3)
+            filename = RemoveFirstMatch(filename, str4)
+            filename = RemoveFirstMatch(filename, str5)
+            filename = RemoveFirstMatch(filename, str6)
 
             If CheckBox1.Checked And filename.StartsWith(" ") Then
                 filename = filename.Substring(1)
@@ -71,7 +71,7 @@ Public Class Form1
     ''' the name unchanged, because IndexOf returns 0 and nothing is cut. Example: "a b.txt" minus "
     ''' b" gives "a.txt".
     ''' </summary>
-    Private Function mysubString(ByVal filename As String, ByVal subStr As String) As String
+    Private Function RemoveFirstMatch(ByVal filename As String, ByVal subStr As String) As String
         If Not subStr Is Nothing Then
             Dim startIndex As Integer = filename.IndexOf(subStr)
 
